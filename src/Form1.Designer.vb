@@ -25,7 +25,7 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.BdkeyBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.BdkDataSet = New WindowsApplication1.bdkDataSet
+        Me.BdkDataSet = New WindowsApplication1.bdkDataSet1
         Me.BdkeyTableAdapter = New WindowsApplication1.bdkDataSetTableAdapters.bdkeyTableAdapter
         Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.BdkDataSetBindingSource = New System.Windows.Forms.BindingSource(Me.components)
@@ -382,7 +382,7 @@ Partial Class Form1
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents BdkDataSet As WindowsApplication1.bdkDataSet
+    Friend WithEvents BdkDataSet As WindowsApplication1.bdkDataSet1
     Friend WithEvents BdkeyBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents BdkeyTableAdapter As WindowsApplication1.bdkDataSetTableAdapters.bdkeyTableAdapter
     Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection

@@ -143,6 +143,7 @@ Public Class Form1
         Dim sqlselect As String
         sqlselect = "select 序号,关键字,排名,搜索量,收录量,网页标题,关键字链接,标题链接 from bdkey order by 序号"
         Dim da As New System.Data.OleDb.OleDbDataAdapter(sqlselect, constr)
+        BdkDataSet.bdkey.Clear()
         da.Fill(BdkDataSet, "bdkey")
         ' Unbinding the grid leaves it empty until the next query binds it again.
         DataGridView1.DataSource = Nothing

@@ -786,3 +786,54 @@ Partial Public Class bdkDataSet1
         End Property
     End Class
 End Class
+
+Namespace bdkDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true)>  _
+    Partial Public Class bdkeyTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _connectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\bdk.mdb"
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function Fill(ByVal dataTable As bdkDataSet1.bdkeyDataTable) As Integer
+            Return Me.FillWith("select 序号,关键字,排名,搜索量,收录量,网页标题,关键字链接,标题链接 from bdkey", dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function FillBy(ByVal dataTable As bdkDataSet1.bdkeyDataTable) As Integer
+            Return Me.FillWith("select 序号,关键字,排名,搜索量,收录量,网页标题,关键字链接,标题链接 from bdkey order by 序号", dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Function FillWith(ByVal commandText As String, ByVal dataTable As bdkDataSet1.bdkeyDataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim adapter As Global.System.Data.OleDb.OleDbDataAdapter = New Global.System.Data.OleDb.OleDbDataAdapter(commandText, Me._connectionString)
+            Return adapter.Fill(dataTable)
+        End Function
+    End Class
+End Namespace
