@@ -3,8 +3,8 @@
 ' and the assembly mono-webkit is in MONO_PATH or beside the program. Navigation.Go fetches the page
 ' with WebClient (so http_proxy applies), parses it with HtmlAgilityPack and raises LoadFinished on
 ' the window's thread; a load that fails raises nothing. Navigation.Stop cancels a load in progress.
-' Members that Mono's WebBrowser calls without needing an answer do nothing; the others throw
-' NotSupportedException.
+' Resize and Reload, which Mono's WebBrowser calls when it is resized or hidden, do nothing; the
+' members it does not call throw NotSupportedException.
 Imports System.Net
 Imports System.Runtime.Remoting
 Imports System.Runtime.Remoting.Activation
@@ -58,29 +58,22 @@ Namespace Mono.WebKit
             Dim caller = CType(msg, IMethodCallMessage)
             Dim result As Object = Nothing
             Select Case caller.MethodName
-                Case "Load", "get_Initialized"
+                Case "Load"
                     result = True
-                Case "get_Offline"
-                    result = False
                 Case "get_Navigation"
                     result = GetTransparentProxy()
                 Case "get_Document"
                     result = loaded
                 Case "add_LoadFinished"
                     loadFinished = CType([Delegate].Combine(loadFinished, caller.GetArg(0)), LoadFinishedEventHandler)
-                Case "remove_LoadFinished"
-                    loadFinished = CType([Delegate].Remove(loadFinished, caller.GetArg(0)), LoadFinishedEventHandler)
                 Case "Go"
-                    If caller.ArgCount <> 1 OrElse Not TypeOf caller.GetArg(0) Is String Then
-                        Return New ReturnMessage(New NotSupportedException("Go"), caller)
-                    End If
                     Go(CStr(caller.GetArg(0)))
                 Case "Stop", "Shutdown"
                     [Stop]()
-                Case "Resize", "FocusIn", "FocusOut", "Activate", "Deactivate", "Reload"
+                Case "Resize", "Reload"
                 Case Else
                     ' The other events are subscribed to, but never raised.
-                    If Not caller.MethodName.StartsWith("add_") AndAlso Not caller.MethodName.StartsWith("remove_") Then
+                    If Not caller.MethodName.StartsWith("add_") Then
                         Return New ReturnMessage(New NotSupportedException(caller.MethodName), caller)
                     End If
             End Select
