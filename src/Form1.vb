@@ -64,9 +64,10 @@ Public Class Form1
             cmd.Parameters.AddWithValue("@biaotiurl", If(biaotiurl, ""))
             Try
                 cmd.ExecuteNonQuery()
-                conn1.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+            Finally
+                conn1.Close()
             End Try
 
             Dim sqlselect As String
@@ -135,9 +136,10 @@ Public Class Form1
         Dim cmd1 As New System.Data.OleDb.OleDbCommand(sql1, conn1)
         Try
             cmd1.ExecuteNonQuery()
-            conn1.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+        Finally
+            conn1.Close()
         End Try
 
         Dim sqlselect As String
