@@ -83,12 +83,12 @@ Public Class Form1
         'debug for 权重
         For Each value1 As HtmlElement In Doc.GetElementsByTagName("div")
             ' The browser control returns the class attribute under the name "ClassName".
-            Dim c111 = value1.GetAttribute("ClassName")
-            If c111 = "pages" Then
+            Dim className = value1.GetAttribute("ClassName")
+            If className = "pages" Then
                 TextBox2.Text = value1.InnerText
             End If
 
-            If c111 = "box_02_l" Then
+            If className = "box_02_l" Then
 
                 Dim s1 As String
                 s1 = value1.InnerText
