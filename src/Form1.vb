@@ -65,7 +65,7 @@ Public Class Form1
             Try
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message)
             Finally
                 conn1.Close()
             End Try
@@ -137,7 +137,7 @@ Public Class Form1
         Try
             cmd1.ExecuteNonQuery()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         Finally
             conn1.Close()
         End Try
